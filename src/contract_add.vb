@@ -6,13 +6,13 @@ Public Class contract_add
     Private dt_contract As DataTable
 
     Private Sub contract_add_Load(ByVal e As Object, ByVal s As System.EventArgs) Handles MyBase.Load
-        If Not CBool(DbHelper.CheckPermission()) Then
+        If Not CBool(DbHelper.userID) Then
             Exit Sub
         End If
         Try
             If flag = "修改" Then
                 ask_sql = "select * from contract_info where id = " & CStr(id)
-                dt_contract = DbHelper.GetDataTable(ask_sql)
+                dt_contract = DbHelper.ExcuteSelect(ask_sql)
                 company.Text = dt_contract.Rows(0)("company").ToString
                 total_money.Text = dt_contract.Rows(0)("total_money").ToString
                 write_time.Value = CDate(dt_contract.Rows(0)("write_time"))
@@ -36,14 +36,14 @@ Public Class contract_add
         Dim temp_total_money As String
         Dim temp_write_time_to_sql As String
         Dim temp_sql As String
-        If Not CBool(DbHelper.CheckPermission()) Then
+        If Not CBool(DbHelper.userID) Then
             Exit Sub
         End If
-        temp_str_1 = DbHelper.CheckIncludeSQLKeyword(Me.company.Text.Trim)
-        temp_total_money = DbHelper.CheckIncludeSQLKeyword(Me.total_money.Text.Trim)
+        temp_str_1 = DbHelper.ReplaceSqlChar(Me.company.Text.Trim)
+        temp_total_money = DbHelper.ReplaceSqlChar(Me.total_money.Text.Trim)
         temp_write_time_to_sql = CStr(Me.write_time.Value.Year) + "-" + CStr(Me.write_time.Value.Month) + "-" + CStr(Me.write_time.Value.Day) + " " + CStr(Me.write_time.Value.Hour) + ":" + CStr(Me.write_time.Value.Minute) + ":" + CStr(Me.write_time.Value.Second)
         temp_addtime_to_sql = CStr(Me.addtime.Value.Year) + "-" + CStr(Me.addtime.Value.Month) + "-" + CStr(Me.addtime.Value.Day) + " " + CStr(Me.addtime.Value.Hour) + ":" + CStr(Me.addtime.Value.Minute) + ":" + CStr(Me.addtime.Value.Second)
-        temp_relation_info = DbHelper.CheckIncludeSQLKeyword(Me.content.Text.Trim)
+        temp_relation_info = DbHelper.ReplaceSqlChar(Me.content.Text.Trim)
         If temp_str_1 = "" Then
             MessageBox.Show("未填写合同单位名称,请重新填写后保存.", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.company.Focus()
@@ -72,7 +72,7 @@ Public Class contract_add
 
         If flag = "新建" Then
             temp_sql = "insert into contract_info (company,total_money,write_time,addtime,content) values ('" + temp_str_1 + "'," + temp_total_money + ",'" + temp_write_time_to_sql + "','" + temp_addtime_to_sql + "','" + temp_relation_info + "')"
-            If DbHelper.ExecuteSql(temp_sql) Then
+            If DbHelper.CheckExecuteSql(temp_sql) Then
                 DbHelper.RunCommand("")
                 MessageBox.Show("操作成功", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -82,7 +82,7 @@ Public Class contract_add
 
         If flag = "修改" Then
             temp_sql = "update contract_info set company='" + temp_str_1 + "',total_money=" + temp_total_money + ",write_time='" + temp_write_time_to_sql + "',addtime='" + temp_addtime_to_sql + "',content='" + temp_relation_info + "' where id = " + CStr(id)
-            If DbHelper.ExecuteSql(temp_sql) Then
+            If DbHelper.CheckExecuteSql(temp_sql) Then
                 DbHelper.RunCommand("")
                 MessageBox.Show("操作成功", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -8,7 +8,7 @@ Public Class mail_template_add
     Dim dt As DataTable
 
     Private Sub mail_template_add_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Not CBool(Access.CheckLicense()) Then
+        If Not CBool(DbHelper.userID) Then
             Return
         End If
 
@@ -16,7 +16,7 @@ Public Class mail_template_add
 
             If (flag = "修改") Then
                 sql = "select * from globalemail where gm_id=" & CStr(id)
-                dt = CType(Access.GetDataTable(sql), DataTable)
+                dt = CType(DbHelper.ExcuteSelect(sql), DataTable)
                 subject.Text = dt.Rows(0)("gm_title").ToString()
                 content.Text = dt.Rows(0)("gm_content").ToString()
             End If
@@ -32,12 +32,12 @@ Public Class mail_template_add
         Dim sqlStr As String
 
         flag_status = True
-        If Not CBool(Access.CheckLicense()) Then
+        If Not CBool(DbHelper.userID) Then
             Return
         End If
 
-        ct = Access.ReplaceQuote(subject.Text.Trim())
-        bt = Access.ReplaceQuote(content.Text.Trim())
+        ct = DbHelper.ReplaceSqlChar(subject.Text.Trim())
+        bt = DbHelper.ReplaceSqlChar(content.Text.Trim())
 
         If (ct = "") Then
             MessageBox.Show("邮件模版主题不能为空", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -53,7 +53,7 @@ Public Class mail_template_add
 
         If (flag = "新建") Then
             sqlStr = "insert into globalemail(gm_type,gm_title,gm_content,gm_time) values ('自定义','" & ct & "','" & bt & "',Now())"
-            If Access.ExcuteNonQuery(sqlStr) Then
+            If DbHelper.CheckExecuteSql(sqlStr) Then
                 MessageBox.Show("邮件模版添加成功", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
@@ -62,7 +62,7 @@ Public Class mail_template_add
 
         If (flag = "修改") Then
             sqlStr = "update globalemail set gm_title='" & ct & "',gm_content='" & bt & "' where gm_id=" & CStr(id)
-            If Access.ExcuteNonQuery(sqlStr) Then
+            If DbHelper.CheckExecuteSql(sqlStr) Then
                 MessageBox.Show("邮件模版修改成功", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()

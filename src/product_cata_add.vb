@@ -5,7 +5,7 @@ Public Class product_cata_add
     Dim sql As String
     Dim dt As DataTable
     Private Sub product_cata_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If CBool(a.o.oo()) = False Then Exit Sub
+        If CBool(DbHelper.userID) = False Then Exit Sub
         Try
             If flag = f.s.cqq(14360) Then 'update
                 sql = f.s.cqq(14364) & id
@@ -25,7 +25,7 @@ Public Class product_cata_add
         Dim subject_ As String
         Dim sql_ As String
 
-        If CBool(a.o.oo()) = False Then Exit Sub
+        If CBool(DbHelper.userID) = False Then Exit Sub
         subject_ = a.o.nm(subject.Text.Trim)
         If subject_ = "" Then
             MessageBox.Show(f.s.cqq(14376), f.s.cqq(14380), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -36,7 +36,7 @@ Public Class product_cata_add
         If flag = f.s.cqq(14384) Then 'add
             sql_ = f.s.cqq(14388) & subject_ & f.s.cqq(14392)
             If a.o.nh(sql_) Then
-                a.o.oq(f.s.cqq(14396))
+                DbHelper.RunCommand(f.s.cqq(14396))
                 MessageBox.Show(f.s.cqq(14400), f.s.cqq(14404), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
@@ -46,7 +46,7 @@ Public Class product_cata_add
         If flag = f.s.cqq(14408) Then
             sql_ = f.s.cqq(14412) & subject_ & f.s.cqq(14416) & id
             If a.o.nh(sql_) Then
-                a.o.oq(f.s.cqq(14420))
+                DbHelper.RunCommand(f.s.cqq(14420))
                 MessageBox.Show(f.s.cqq(14424), f.s.cqq(14428), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()

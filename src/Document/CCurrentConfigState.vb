@@ -19,7 +19,7 @@ Namespace Document
         '报表设置(纸张、边距等)
         <Category("报表配置"), Description("打印设置")> Public Property PrintOptions() As PrintOptions
         '克隆文档信息
-        Public Function Clone() As DocumentInformation Implements LzmTW.SerialConfig.IConfigInformation.Clone
+        Public Function Clone() As Object Implements LzmTW.SerialConfig.IConfigInformation.Clone
             ' DirectCast throws InvalidCastException if the copy is not a DocumentInformation.
             Return DirectCast(Serialize.Clone(Me), DocumentInformation)
         End Function

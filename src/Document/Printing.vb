@@ -30,29 +30,29 @@ Public Class Printing
         Return PS.DefaultPageSettings.PrinterSettings.PrinterName
     End Function
 
-    Public Shared Function DefaultPapersize(ByVal PrinterName As String) As PaperSize
+    Public Shared Function DefaultPapersize(ByVal PrinterName As String) As System.Drawing.Printing.PaperSize
         Dim PS As New PrinterSettings
         PS.PrinterName = PrinterName
         Return PS.DefaultPageSettings.PaperSize
     End Function
-    Public Shared Function Papersize(ByVal Papersizes() As PaperSize, ByVal PaperName As String) As PaperSize
+    Public Shared Function Papersize(ByVal Papersizes() As System.Drawing.Printing.PaperSize, ByVal PaperName As String) As System.Drawing.Printing.PaperSize
         ' Falls back to the first entry when no name matches, and throws on an empty array.
         Papersize = Papersizes(0)
-        For Each Pa As PaperSize In Papersizes
+        For Each Pa As System.Drawing.Printing.PaperSize In Papersizes
             If Pa.PaperName = PaperName Then Return Pa
         Next
     End Function
 
-    Public Shared Function Papersize(ByVal PrinterName As String, ByVal PaperName As String) As PaperSize
+    Public Shared Function Papersize(ByVal PrinterName As String, ByVal PaperName As String) As System.Drawing.Printing.PaperSize
         ' Falls back to the printer's default paper when no name matches.
         Papersize = DefaultPapersize(PrinterName)
-        For Each Pa As PaperSize In Papersizes(PrinterName)
+        For Each Pa As System.Drawing.Printing.PaperSize In Papersizes(PrinterName)
             If Pa.PaperName = PaperName Then Return Pa
         Next
     End Function
 
     Public Shared Function PrinterName(ByVal RawKind As Integer) As String
-        Dim Pa As PaperSize, PN As String
+        Dim Pa As System.Drawing.Printing.PaperSize, PN As String
         ' Exit For leaves only the inner loop, so a later printer offering the kind replaces an
         ' earlier match. The default printer is kept when none offers it.
         PrinterName = DefaultPrinterName()
@@ -66,12 +66,12 @@ Public Class Printing
         Next
     End Function
 
-    Public Shared Function Papersizes(ByVal PrinterName As String) As PaperSize()
+    Public Shared Function Papersizes(ByVal PrinterName As String) As System.Drawing.Printing.PaperSize()
         Dim PS As New PageSettings
         PS.PrinterSettings.PrinterName = PrinterName
         ' An upper bound of Count - 1 gives Count slots, so a printer with no sizes yields an
         ' empty array.
-        Dim Pas(PS.PrinterSettings.PaperSizes.Count - 1) As PaperSize
+        Dim Pas(PS.PrinterSettings.PaperSizes.Count - 1) As System.Drawing.Printing.PaperSize
         PS.PrinterSettings.PaperSizes.CopyTo(Pas, 0)
         Return Pas
     End Function

@@ -110,7 +110,7 @@ Public Class PrintOptions
 
     Public Shared Function DefaultPrintOptions() As PrintOptions
         ' A new PageSettings starts from the system's default printer.
-        Dim ps As New Printing.PageSettings
+        Dim ps As New System.Drawing.Printing.PageSettings
         Dim po As New PrintOptions
 
         With ps.PrinterSettings.DefaultPageSettings
@@ -123,7 +123,7 @@ Public Class PrintOptions
             po.Papersize.Width = .PaperSize.Width
             ' Only PaperKind.Custom counts as custom. A fresh Papersize starts custom until filled
             ' from a printer.
-            po.Papersize.IsCustom = (.PaperSize.Kind = Printing.PaperKind.Custom)
+            po.Papersize.IsCustom = (.PaperSize.Kind = System.Drawing.Printing.PaperKind.Custom)
             po.Papersize.IsLandscape = .Landscape
             po.Margins.Bottom = .Margins.Bottom
             po.Margins.Left = .Margins.Left

@@ -1,0 +1,2 @@
+' The forms share one UI: no parallel runs.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
