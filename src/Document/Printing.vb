@@ -22,7 +22,8 @@ Public Class Printing
     Shared Sub New()
         Dim PS As New PageSettings
         ReDim _InstallPrinters(PrinterSettings.InstalledPrinters.Count - 1)
-        PrinterSettings.InstalledPrinters.CopyTo(_InstallPrinters, 0)
+        ' Through ICollection: Mono does not implement the typed CopyTo.
+        CType(PrinterSettings.InstalledPrinters, ICollection).CopyTo(_InstallPrinters, 0)
     End Sub
 
     Public Shared Function DefaultPrinterName() As String
@@ -72,7 +73,7 @@ Public Class Printing
         ' An upper bound of Count - 1 gives Count slots, so a printer with no sizes yields an
         ' empty array.
         Dim Pas(PS.PrinterSettings.PaperSizes.Count - 1) As System.Drawing.Printing.PaperSize
-        PS.PrinterSettings.PaperSizes.CopyTo(Pas, 0)
+        CType(PS.PrinterSettings.PaperSizes, ICollection).CopyTo(Pas, 0)
         Return Pas
     End Function
 
