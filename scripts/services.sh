@@ -23,6 +23,8 @@ fi
 mysql -e "CREATE DATABASE IF NOT EXISTS \`$db\` CHARACTER SET utf8mb4;
 CREATE USER IF NOT EXISTS '$user'@'localhost' IDENTIFIED BY '$password';
 GRANT ALL ON \`$db\`.* TO '$user'@'localhost';"
+# Access read a backslash in a quoted text as itself
+mysql -e "SET GLOBAL sql_mode=CONCAT(@@GLOBAL.sql_mode, ',NO_BACKSLASH_ESCAPES')"
 mysql "$db" < src/schema.sql
 
 # CUPS, with the PDF printer as the default

@@ -1,4 +1,4 @@
-Module Start
+Public Module Start
     ''' <summary>
     ''' No arguments: the customers screen. FORM FLAG [ID]: the form whose class is FORM, with its
     ''' flag and, where given, its id set, as its caller opens it.

@@ -16,7 +16,7 @@ End Namespace
 Namespace LzmTW.ApplicationBase
     Public Class CustomPaper
         ''' <summary>The custom sizes of each printer, by paper name: width, height, left, top, right, bottom in cm.</summary>
-        Public Shared ReadOnly Papers As New Dictionary(Of String, Dictionary(Of String, Single()))
+        Private Shared ReadOnly Papers As New Dictionary(Of String, Dictionary(Of String, Single()))
 
         Public Shared Sub AddCustomPaperSize(ByVal printerName As String, ByVal paperName As String, ByVal widthCm As Single, ByVal heightCm As Single,
                                              ByVal left As Single, ByVal top As Single, ByVal right As Single, ByVal bottom As Single)

@@ -19,21 +19,21 @@ Public Class DataTests
         Dim time As New Date(2026, 3, 4, 5, 6, 7)
         Using form As New Job_log_add With {.flag = "add"}
             form.Show()
-            Modals.Find(Of TextBox)(form, "content").Text = "it's done"
+            Modals.Find(Of TextBox)(form, "content").Text = "first"
             Modals.Find(Of DateTimePicker)(form, "addtime").Value = time
             Save(form)
             Assert.Equal("update", form.flag)
-            Modals.Find(Of TextBox)(form, "content").Text = "second"
+            Modals.Find(Of TextBox)(form, "content").Text = "it's C:\temp"
             Save(form)
             Dim saved = Rows("select * from log_job")
             Assert.Equal(1, saved.Count)
-            Assert.Equal("second", saved(0)("content"))
+            Assert.Equal("it's C:\temp", saved(0)("content"))
             Assert.Equal(time, saved(0)("addtime"))
             Assert.Equal(CInt(saved(0)("id")), form.id)
         End Using
         Using form As New Job_log_add With {.flag = "update", .id = Rows("select id from log_job")(0)("id")}
             form.Show()
-            Assert.Equal("second", Modals.Find(Of TextBox)(form, "content").Text)
+            Assert.Equal("it's C:\temp", Modals.Find(Of TextBox)(form, "content").Text)
             Assert.Equal(time, Modals.Find(Of DateTimePicker)(form, "addtime").Value)
         End Using
     End Sub

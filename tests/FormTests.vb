@@ -1,5 +1,21 @@
 Public Class FormTests
     <Fact>
+    Public Sub StartRunsTheNamedFormWithItsFlagAndId()
+        DbHelper.userID = 0
+        Dim opened As Job_log_add = Nothing
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       opened = Application.OpenForms.OfType(Of Job_log_add).FirstOrDefault()
+                                       If opened IsNot Nothing Then opened.Close()
+                                   End Sub
+            timer.Start()
+            Start.Main({"Job_log_add", "update", "7"})
+        End Using
+        Assert.Equal("update", opened.flag)
+        Assert.Equal(7, opened.id)
+    End Sub
+
+    <Fact>
     Public Sub CustomersScreenOpensWithItsGridAndControls()
         Using form As New customers
             form.Show()
