@@ -30,6 +30,29 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub EmptyPrinterNameWithNoPrinterFailsAsNoPrinter()
+        ' Mono reads the printers once per domain, and CUPS its server once per thread.
+        Environment.SetEnvironmentVariable("CUPS_SERVER", "/nonexistent")
+        Try
+            Dim domain = AppDomain.CreateDomain("no printer", Nothing, New AppDomainSetup With {.ApplicationBase = IO.Path.GetDirectoryName(GetType(DocumentTests).Assembly.Location)})
+            Dim worker As New Threading.Thread(Sub() domain.DoCallBack(AddressOf SetEmptyPrinterName))
+            worker.Start()
+            worker.Join()
+            Assert.Equal(True, domain.GetData("no printer"))
+        Finally
+            Environment.SetEnvironmentVariable("CUPS_SERVER", Nothing)
+        End Try
+    End Sub
+
+    Private Shared Sub SetEmptyPrinterName()
+        Try
+            Dim po As New PrintOptions With {.PrinterName = ""}
+        Catch ex As System.Drawing.Printing.InvalidPrinterException
+            AppDomain.CurrentDomain.SetData("no printer", True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SettersKeepEqualValuesAndEqualsComparesAsWritten()
         Dim po As New PrintOptions
         Dim paper = po.Papersize

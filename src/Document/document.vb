@@ -114,9 +114,8 @@ Public Class PrintOptions
         Dim po As New PrintOptions
 
         With ps.PrinterSettings.DefaultPageSettings
-            ' The setter sends an empty name back into this method, so the name read here must be
-            ' non-empty.
-            po.PrinterName = .PrinterSettings.PrinterName
+            ' The setter sends an empty name back into this method, so the name is stored directly.
+            po._printerName = .PrinterSettings.PrinterName
             po.Papersize.PaperName = .PaperSize.PaperName
             po.Papersize.RawKind = .PaperSize.RawKind
             po.Papersize.Height = .PaperSize.Height
