@@ -82,6 +82,7 @@ Partial Module o
             oleDad = New System.Data.OleDb.OleDbDataAdapter(New System.Data.OleDb.OleDbCommand(sql, ml))
             dkx(oleDad, _dt)
         Catch ex As System.Exception
+            dkz(ex, sql)
         End Try
         Return _dt
     End Function
@@ -174,7 +175,9 @@ Partial Module o
             sql = f.s.cqq(1248) & tableName & f.s.cqq(1252) & CardNumber
         End If
         _dt = dik(sql)
-        re = dio(dla(CType([dim](_dt), DataRowCollection)(0), f.s.cqq(1260)))
+        If dil([dim](_dt)) > 0 Then
+            re = dio(dla(CType([dim](_dt), DataRowCollection)(0), f.s.cqq(1260)))
+        End If
         Return re
     End Function
     Public Function nk(ByVal tableName As String, ByVal CardNumber As String, ByVal cardkind As String) As String
