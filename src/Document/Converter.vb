@@ -16,6 +16,7 @@ Public Class Converter
                 .ApplyPageMargins(DocumentMarginsToCryMargins(printOptions.Margins))
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Shared Sub CryPrintOptionsToDocumentPrintOptions(ByVal cryPrintOptions As CrystalDecisions.CrystalReports.Engine.PrintOptions, ByVal printOptions As PrintOptions)
