@@ -50,7 +50,7 @@ Public Class contract_add
             Exit Sub
         End If
         If temp_total_money = "" Then
-            MessageBox.Show("", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("未填写合同金额,请重新填写后保存.", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
             total_money.Focus()
             Exit Sub
         End If
