@@ -14,7 +14,7 @@ Public Module DbHelper
         End Get
     End Property
 
-    '执行有结果的查询，出错时返回空表
+    '执行有结果的查询，出错时显示错误并返回空表
     Public Function ExcuteSelect(ByVal sql As String) As DataTable
         Dim dt As New DataTable
         Try
@@ -22,6 +22,7 @@ Public Module DbHelper
                 adapter.Fill(dt)
             End Using
         Catch ex As Exception
+            ShowError(sql, ex)
         End Try
         Return dt
     End Function
@@ -35,12 +36,16 @@ Public Module DbHelper
             End Using
             Return True
         Catch ex As Exception
-            Dim de As New dlg_error
-            de.txt_error.Text = sql & vbCrLf & ex.Message
-            de.ShowDialog()
+            ShowError(sql, ex)
             Return False
         End Try
     End Function
+
+    Private Sub ShowError(ByVal sql As String, ByVal ex As Exception)
+        Dim de As New dlg_error
+        de.txt_error.Text = sql & vbCrLf & ex.Message
+        de.ShowDialog()
+    End Sub
 
     Public Function ReplaceSqlChar(ByVal s As String) As String
         Return s.Replace("'", "''")

@@ -144,6 +144,9 @@ Public Class DataTests
     Public Sub OneValueFallsBackToTheDefault()
         Assert.Equal("0", DbHelper.GetSelectRecordsOneValue("select max(id) as id from log_job", "id", "0"))
         Assert.Equal("0", DbHelper.GetSelectRecordsOneValue("select id from log_job", "id", "0"))
-        Assert.Equal(0, DbHelper.ExcuteSelect("select * from no_such_table").Rows.Count)
+        Dim rows As Integer = -1
+        Modals.Run(Sub() rows = DbHelper.ExcuteSelect("select * from no_such_table").Rows.Count)
+        Assert.Equal(0, rows)
+        Assert.Contains("select * from no_such_table", Modals.Seen.Single())
     End Sub
 End Class
