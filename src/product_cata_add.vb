@@ -9,7 +9,7 @@ Public Class product_cata_add
         Try
             If flag = f.s.cqq(14360) Then 'update
                 sql = f.s.cqq(14364) & id
-                dt = a.o.ng(sql)
+                dt = DataAccess.Db.GetDataTable(sql)
                 subject.Text = dt.Rows(0).Item(f.s.cqq(14368)).ToString 'this must be subject ,not subject id , subject id need not to display
             End If
         Catch ex As Exception
@@ -26,7 +26,7 @@ Public Class product_cata_add
         Dim sql_ As String
 
         If CBool(DbHelper.userID) = False Then Exit Sub
-        subject_ = a.o.nm(subject.Text.Trim)
+        subject_ = DataAccess.Db.ReplaceSqlChar(subject.Text.Trim)
         If subject_ = "" Then
             MessageBox.Show(f.s.cqq(14376), f.s.cqq(14380), MessageBoxButtons.OK, MessageBoxIcon.Information)
             subject.Focus()
@@ -35,7 +35,7 @@ Public Class product_cata_add
 
         If flag = f.s.cqq(14384) Then 'add
             sql_ = f.s.cqq(14388) & subject_ & f.s.cqq(14392)
-            If a.o.nh(sql_) Then
+            If DataAccess.Db.ExecuteSql(sql_) Then
                 DbHelper.RunCommand(f.s.cqq(14396))
                 MessageBox.Show(f.s.cqq(14400), f.s.cqq(14404), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -45,7 +45,7 @@ Public Class product_cata_add
 
         If flag = f.s.cqq(14408) Then
             sql_ = f.s.cqq(14412) & subject_ & f.s.cqq(14416) & id
-            If a.o.nh(sql_) Then
+            If DataAccess.Db.ExecuteSql(sql_) Then
                 DbHelper.RunCommand(f.s.cqq(14420))
                 MessageBox.Show(f.s.cqq(14424), f.s.cqq(14428), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK

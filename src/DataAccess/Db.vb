@@ -1,8 +1,8 @@
 Imports calvara
-Namespace Global.a
-Partial Module o
+Namespace Global.DataAccess
+Module Db
     Public mk As Boolean
-    Public ml As System.Data.OleDb.OleDbConnection
+    Public connection As System.Data.OleDb.OleDbConnection
     Public mm As String
     Public mn As String
     Public mo As String
@@ -23,16 +23,15 @@ Partial Module o
     Public nd As Integer
     Public ne As Date
     Public nf As Boolean
-    Private Declare Function os Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal name As String, ByVal key As String, ByVal _default As String, ByVal retval As String, ByVal cb As Integer, ByVal file As String) As Integer
-    Private Declare Function ot Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal name As String, ByVal key As String, ByVal str As String, ByVal file As String) As Integer
+    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal name As String, ByVal key As String, ByVal _default As String, ByVal retval As String, ByVal cb As Integer, ByVal file As String) As Integer
+    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal name As String, ByVal key As String, ByVal str As String, ByVal file As String) As Integer
     Sub New()
         ' 初始化数据层
-        pb()
         mk = False
         '存放连接语句
-        ml = New System.Data.OleDb.OleDbConnection(pb(f.s.cqq(1220), dhg(), f.s.cqq(1224)))
+        connection = New System.Data.OleDb.OleDbConnection(f.s.cqq(1220) & Application.StartupPath & f.s.cqq(1224))
         mm = ""
-        mn = dhg() & f.s.cqq(1228)
+        mn = Application.StartupPath & f.s.cqq(1228)
         mo = ""
         mp = ""
         mq = ""
@@ -46,7 +45,7 @@ Partial Module o
         nb = New DataSet
         nc = ""
         nd = 1
-        ne = dhh()
+        ne = Today
         nf = True
     End Sub
     ''' <summary>
@@ -58,15 +57,14 @@ Partial Module o
     ''' 需要检索的值
     ''' </param>
     ''' <returns>dt</returns>
-    Public Function ng(ByVal dt As DataTable, ByVal where As String, ByVal keyword As String) As DataTable
-        Dim row As DataRow(), aa As DataTable, i As Integer
-        aa = New DataTable
-        aa = pb(dt)
-        row = dhy(dt, where, keyword)
+    Public Function GetDataTable(ByVal dt As DataTable, ByVal where As String, ByVal keyword As String) As DataTable
+        Dim row As DataRow(), result As DataTable, i As Integer
+        result = dt.Clone()
+        row = dt.Select(where, keyword)
         For i = 0 To row.Length - 1
-            pb(aa, row(i))
+            result.ImportRow(row(i))
         Next
-        Return aa
+        Return result
     End Function
     '<summary>
     '执行有结果的查询 如SELECT语句
@@ -75,14 +73,14 @@ Partial Module o
     '查询语句
     '</param>
     '返回DataTable
-    Public Function ng(ByVal sql As String) As DataTable
+    Public Function GetDataTable(ByVal sql As String) As DataTable
         Dim oleDad As System.Data.OleDb.OleDbDataAdapter
         Dim _dt As New DataTable
         Try
-            oleDad = New System.Data.OleDb.OleDbDataAdapter(New System.Data.OleDb.OleDbCommand(sql, ml))
-            dkx(oleDad, _dt)
+            oleDad = New System.Data.OleDb.OleDbDataAdapter(New System.Data.OleDb.OleDbCommand(sql, connection))
+            oleDad.Fill(_dt)
         Catch ex As System.Exception
-            dkz(ex, sql)
+            ShowError(ex, sql)
         End Try
         Return _dt
     End Function
@@ -94,7 +92,7 @@ Partial Module o
     ''' <param name="startPage">开始页码数</param>
     ''' <param name="endPage">结束页码数</param>
     ''' <returns>不为null，DataTable</returns>
-    Public Function ng(ByVal strSQLCont As String, ByVal inSql As String, ByVal startPage As Integer, ByVal endPage As Integer) As DataTable
+    Public Function GetDataTable(ByVal strSQLCont As String, ByVal inSql As String, ByVal startPage As Integer, ByVal endPage As Integer) As DataTable
         Dim pageCount As DataSet
         Dim temp As DataTable
         temp = New DataTable
@@ -102,13 +100,13 @@ Partial Module o
 
         Dim OleDad As System.Data.OleDb.OleDbDataAdapter
         Try
-            OleDad = New System.Data.OleDb.OleDbDataAdapter(New System.Data.OleDb.OleDbCommand(inSql, ml))
-            pb(OleDad, pageCount, startPage, endPage, strSQLCont) '这里是添加数据的，以pageCount为容器
+            OleDad = New System.Data.OleDb.OleDbDataAdapter(New System.Data.OleDb.OleDbCommand(inSql, connection))
+            OleDad.Fill(pageCount, startPage, endPage, strSQLCont) '这里是添加数据的，以pageCount为容器
 
-            temp = dky(die(pageCount), strSQLCont) '这里返回有效的数据。
+            temp = pageCount.Tables(strSQLCont) '这里返回有效的数据。
 
         Catch ex As Exception
-            dkz(ex, inSql)
+            ShowError(ex, inSql)
         End Try
 
         Return temp
@@ -116,23 +114,23 @@ Partial Module o
     '<summary>
     '执行更新或增加语句 如UPDATE或INSERT
     '</summary>
-    ''' <param name="xuansql">
+    ''' <param name="sql">
     '需执行的SQL语句
     '</param>
     '返回是否执行成功
-    Public Function nh(ByVal xuansql As String) As Boolean
-        Dim _Command As New System.Data.OleDb.OleDbCommand(xuansql, ml)
+    Public Function ExecuteSql(ByVal sql As String) As Boolean
+        Dim _Command As New System.Data.OleDb.OleDbCommand(sql, connection)
         Try
-            If dig(ml) = ConnectionState.Open Then
-                dih(ml)
+            If connection.State = ConnectionState.Open Then
+                connection.Close()
             End If
-            dii(ml)
-            dij(_Command)
-            dih(ml)
-            nh = True
+            connection.Open()
+            _Command.ExecuteNonQuery()
+            connection.Close()
+            ExecuteSql = True
         Catch ex As System.Exception
-            dkz(ex, xuansql)
-            nh = False
+            ShowError(ex, sql)
+            ExecuteSql = False
         End Try
     End Function
     '<summary>
@@ -141,25 +139,25 @@ Partial Module o
     '<param name="str">数据库表名</param>
     '<param name="condition">查询条件</param>
     '<returns>条件查询出的记录数</returns>
-    Public Function ni(ByVal str As String, ByVal condition As String) As Integer
+    Public Function GetRecordCount(ByVal str As String, ByVal condition As String) As Integer
         Dim re As Integer
         Dim _dt As DataTable
-        Dim _Command As New System.Data.OleDb.OleDbCommand(str, ml)
+        Dim _Command As New System.Data.OleDb.OleDbCommand(str, connection)
         Try
-            If dig(ml) = ConnectionState.Open Then
-                dih(ml)
+            If connection.State = ConnectionState.Open Then
+                connection.Close()
             End If
-            dii(ml)
-            dij(_Command)
-            dih(ml)
-            _dt = dik(pb(f.s.cqq(1236), condition, f.s.cqq(1240)))
-            If dil(_dt.Rows) > 0 Then
-                re = din(dla(pb([dim](_dt), 0), f.s.cqq(1244)).ToString())
+            connection.Open()
+            _Command.ExecuteNonQuery()
+            connection.Close()
+            _dt = GetDataTable(f.s.cqq(1236) & condition & f.s.cqq(1240))
+            If _dt.Rows.Count > 0 Then
+                re = CInt(_dt.Rows(0)(f.s.cqq(1244)).ToString())
             Else
                 re = 0
             End If
         Catch ex As System.Exception
-            nn(ex, str)
+            ShowError(ex, str)
             re = 0
         End Try
         Return re
@@ -169,14 +167,14 @@ Partial Module o
         Dim _dt As DataTable
         Dim re As String
         re = ""
-        If pb(CardNumber, "", False) = 0 Then
-            sql = dlb(f.s.cqq(1256), tableName)
+        If CardNumber = "" Then
+            sql = f.s.cqq(1256) & tableName
         Else
             sql = f.s.cqq(1248) & tableName & f.s.cqq(1252) & CardNumber
         End If
-        _dt = dik(sql)
-        If dil([dim](_dt)) > 0 Then
-            re = dio(dla(CType([dim](_dt), DataRowCollection)(0), f.s.cqq(1260)))
+        _dt = GetDataTable(sql)
+        If _dt.Rows.Count > 0 Then
+            re = CStr(_dt.Rows(0)(f.s.cqq(1260)))
         End If
         Return re
     End Function
@@ -184,23 +182,15 @@ Partial Module o
         Dim _sql As String
         Dim _dt As DataTable
         Dim _str As String
-        Dim _strrr As String()
         _str = ""
         If cardkind = "" Then
-            _sql = pb(f.s.cqq(1276), CardNumber, f.s.cqq(1280), tableName)
+            _sql = f.s.cqq(1276) & CardNumber & f.s.cqq(1280) & tableName
         Else
-            _strrr = New String(5) {}
-            _strrr(0) = f.s.cqq(1264)
-            _strrr(1) = CardNumber
-            _strrr(2) = f.s.cqq(1268)
-            _strrr(3) = tableName
-            _strrr(4) = f.s.cqq(1272)
-            _strrr(5) = cardkind
-            _sql = dip(_strrr)
+            _sql = f.s.cqq(1264) & CardNumber & f.s.cqq(1268) & tableName & f.s.cqq(1272) & cardkind
         End If
-        _dt = dik(_sql)
-        If dil([dim](_dt)) > 0 Then
-            _str = dla(pb([dim](_dt), 0), f.s.cqq(1284)).ToString()
+        _dt = GetDataTable(_sql)
+        If _dt.Rows.Count > 0 Then
+            _str = _dt.Rows(0)(f.s.cqq(1284)).ToString()
         End If
         If _str = "" Then
             _str = f.s.cqq(1288)
@@ -211,98 +201,71 @@ Partial Module o
         Dim _sql As String
         Dim _dt As DataTable
         Dim re As String
-        Dim _strrr As String()
         re = ""
-        If pb(cardkind, "", False) = 0 Then
-            _sql = pb(f.s.cqq(1304), CardNumber, f.s.cqq(1308), tableName)
+        If cardkind = "" Then
+            _sql = f.s.cqq(1304) & CardNumber & f.s.cqq(1308) & tableName
         Else
-            _strrr = New String(5) {}
-            _strrr(0) = f.s.cqq(1292)
-            _strrr(1) = CardNumber
-            _strrr(2) = f.s.cqq(1296)
-            _strrr(3) = tableName
-            _strrr(4) = f.s.cqq(1300)
-            _strrr(5) = cardkind
-            _sql = dip(_strrr)
+            _sql = f.s.cqq(1292) & CardNumber & f.s.cqq(1296) & tableName & f.s.cqq(1300) & cardkind
         End If
-        _dt = dik(_sql)
-        If dil(_dt.Rows) <= 0 Then
+        _dt = GetDataTable(_sql)
+        If _dt.Rows.Count <= 0 Then
             re = f.s.cqq(1312)
         Else
-            re = dio(dla(CType([dim](_dt), DataRowCollection)(0), CardNumber))
+            re = CStr(_dt.Rows(0)(CardNumber))
         End If
         Return re
     End Function
-    Public Function nm(ByVal sql As String) As String
-        sql = dhz(sql, f.s.cqq(1316), f.s.cqq(1320))
+    Public Function ReplaceSqlChar(ByVal sql As String) As String
+        sql = Replace(sql, f.s.cqq(1316), f.s.cqq(1320))
         Return sql
     End Function
-    Public Sub nn(ByVal ex As Exception, ByVal sql As String)
+    Public Sub ShowError(ByVal ex As Exception, ByVal sql As String)
         Dim de As calvara.dlg_error
         Dim str, path As String
         de = New calvara.dlg_error
-        dlc(diq(de), pb(f.s.cqq(1324), sql, f.s.cqq(1328), dir(ex)))
-        dis(de)
-        path = dlb(dhg(), f.s.cqq(1332))
+        de.txt_error.Text = f.s.cqq(1324) & sql & f.s.cqq(1328) & ex.Message
+        de.ShowDialog()
+        path = Application.StartupPath & f.s.cqq(1332)
         If Not System.IO.File.Exists(path) Then
-            dit(path)
+            System.IO.File.Create(path).Close()
         End If
-        str = dlb(f.s.cqq(1336), dhj())
-        str = pb(str, dhk().ToString(), dhj())
-        str = pb(str, f.s.cqq(1340), sql, dhj())
-        str = pb(str, f.s.cqq(1344), diu(ex), System.Environment.NewLine)
-        str = pb(str, "", System.Environment.NewLine)
-        dld(path, str)
+        str = f.s.cqq(1336) & System.Environment.NewLine
+        str = str & Now.ToString() & System.Environment.NewLine
+        str = str & f.s.cqq(1340) & sql & System.Environment.NewLine
+        str = str & f.s.cqq(1344) & ex.ToString() & System.Environment.NewLine
+        str = str & System.Environment.NewLine
+        System.IO.File.AppendAllText(path, str)
     End Sub
-    Public Sub no(ByVal listBox As CheckedListBox, ByVal tableName As String, ByVal textField As String, ByVal valueField As String, ByVal filter As String, ByVal condition As String, ByVal other As String)
+    Public Sub FillCheckedListBox(ByVal listBox As CheckedListBox, ByVal tableName As String, ByVal textField As String, ByVal valueField As String, ByVal filter As String, ByVal condition As String, ByVal other As String)
         Dim _dt As DataTable
         Dim _sql As String
-        Dim _strrr As String()
-        If pb(condition, "", False) <> 0 Then
-            condition = dlb(f.s.cqq(1348), condition)
+        If condition <> "" Then
+            condition = f.s.cqq(1348) & condition
         End If
-        If pb(filter, "", False) = 0 Then
-            _strrr = New String(6) {}
-            _strrr(0) = f.s.cqq(1352)
-            _strrr(1) = valueField
-            _strrr(2) = f.s.cqq(1356)
-            _strrr(3) = textField
-            _strrr(4) = f.s.cqq(1360)
-            _strrr(5) = tableName
-            _strrr(6) = condition
-            _sql = dip(_strrr)
+        If filter = "" Then
+            _sql = f.s.cqq(1352) & valueField & f.s.cqq(1356) & textField & f.s.cqq(1360) & tableName & condition
         Else
-            _strrr = New String(8) {}
-            _strrr(0) = f.s.cqq(1364)
-            _strrr(1) = valueField
-            _strrr(2) = f.s.cqq(1368)
-            _strrr(3) = textField
-            _strrr(4) = f.s.cqq(1372)
-            _strrr(5) = tableName
-            _strrr(6) = f.s.cqq(1376)
-            _strrr(7) = filter
-            _strrr(8) = condition
-            _sql = dip(_strrr)
+            _sql = f.s.cqq(1364) & valueField & f.s.cqq(1368) & textField & f.s.cqq(1372) & tableName & f.s.cqq(1376) & filter & condition
         End If
-        _dt = dik(_sql)
-        dle(listBox, _dt)
+        _dt = GetDataTable(_sql)
+        listBox.DataSource = _dt
         listBox.DisplayMember = textField
-        dlf(listBox, valueField)
+        listBox.ValueMember = valueField
     End Sub
-    Public Sub np(ByVal listBox As CheckedListBox, ByVal field As String, ByVal checkedValues As String)
+    Public Sub SetCheckedItems(ByVal listBox As CheckedListBox, ByVal field As String, ByVal checkedValues As String)
         Dim _values As String()
         Dim i, j As Integer
         Dim _item As Object
-        If diw(div(listBox)) > 0 And pb(checkedValues, "", False) = 0 Then
-            dmk(listBox, 0)
+        If listBox.Items.Count > 0 And checkedValues = "" Then
+            listBox.SelectedIndex = 0
         End If
-        _values = dlg(checkedValues, New Char() {","c})
-        For i = 0 To diw(div(listBox)) - 1
-            _item = dml(listBox.Items, i)
-            If Not diy(dix(dia(_item, New Object() {field}, Nothing))) Then
+        _values = checkedValues.Split(New Char() {","c})
+        For i = 0 To listBox.Items.Count - 1
+            _item = listBox.Items(i)
+            If Not IsDBNull(_item(field)) Then
                 For j = 0 To _values.Length - 1
-                    If dmx(dia(CType(div(listBox), ListBox.ObjectCollection)(i), New Object() {field}, Nothing), _values(j), False) Then
-                        pb(listBox, i, True)
+                    If listBox.Items(i)(field) = _values(j) Then
+                        listBox.SetItemChecked(i, True)
                     End If
                 Next
             End If
