@@ -16,7 +16,7 @@ Public Class mail_template_add
 
             If (flag = "修改") Then
                 sql = "select * from globalemail where gm_id=" & CStr(id)
-                dt = CType(DbHelper.ExcuteSelect(sql), DataTable)
+                dt = DbHelper.ExcuteSelect(sql)
                 subject.Text = dt.Rows(0)("gm_title").ToString()
                 content.Text = dt.Rows(0)("gm_content").ToString()
             End If
@@ -27,8 +27,8 @@ Public Class mail_template_add
     End Sub
 
     Private Sub bt_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_save.Click
-        Dim bt As String
-        Dim ct As String
+        Dim content_ As String
+        Dim subject_ As String
         Dim sqlStr As String
 
         flag_status = True
@@ -36,23 +36,23 @@ Public Class mail_template_add
             Return
         End If
 
-        ct = DbHelper.ReplaceSqlChar(subject.Text.Trim())
-        bt = DbHelper.ReplaceSqlChar(content.Text.Trim())
+        subject_ = DbHelper.ReplaceSqlChar(subject.Text.Trim())
+        content_ = DbHelper.ReplaceSqlChar(content.Text.Trim())
 
-        If (ct = "") Then
+        If (subject_ = "") Then
             MessageBox.Show("邮件模版主题不能为空", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
             subject.Focus()
             Return
         End If
 
-        If (bt = "") Then
+        If (content_ = "") Then
             MessageBox.Show("邮件模版内容不能为空", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
             content.Focus()
             Return
         End If
 
         If (flag = "新建") Then
-            sqlStr = "insert into globalemail(gm_type,gm_title,gm_content,gm_time) values ('自定义','" & ct & "','" & bt & "',Now())"
+            sqlStr = "insert into globalemail(gm_type,gm_title,gm_content,gm_time) values ('自定义','" & subject_ & "','" & content_ & "',Now())"
             If DbHelper.CheckExecuteSql(sqlStr) Then
                 MessageBox.Show("邮件模版添加成功", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -61,7 +61,7 @@ Public Class mail_template_add
         End If
 
         If (flag = "修改") Then
-            sqlStr = "update globalemail set gm_title='" & ct & "',gm_content='" & bt & "' where gm_id=" & CStr(id)
+            sqlStr = "update globalemail set gm_title='" & subject_ & "',gm_content='" & content_ & "' where gm_id=" & CStr(id)
             If DbHelper.CheckExecuteSql(sqlStr) Then
                 MessageBox.Show("邮件模版修改成功", "邮件模版保存", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
