@@ -5,7 +5,7 @@ Public Class contract_add
     Private ask_sql As String
     Private dt_contract As DataTable
 
-    Private Sub contract_add_Load(ByVal e As Object, ByVal s As System.EventArgs) Handles MyBase.Load
+    Private Sub contract_add_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not CBool(DbHelper.userID) Then
             Exit Sub
         End If
@@ -31,7 +31,7 @@ Public Class contract_add
 
     Private Sub bt_save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_save.Click
         Dim temp_addtime_to_sql As String
-        Dim temp_str_1 As String
+        Dim temp_company As String
         Dim temp_relation_info As String
         Dim temp_total_money As String
         Dim temp_write_time_to_sql As String
@@ -39,12 +39,12 @@ Public Class contract_add
         If Not CBool(DbHelper.userID) Then
             Exit Sub
         End If
-        temp_str_1 = DbHelper.ReplaceSqlChar(Me.company.Text.Trim)
+        temp_company = DbHelper.ReplaceSqlChar(Me.company.Text.Trim)
         temp_total_money = DbHelper.ReplaceSqlChar(Me.total_money.Text.Trim)
         temp_write_time_to_sql = CStr(Me.write_time.Value.Year) + "-" + CStr(Me.write_time.Value.Month) + "-" + CStr(Me.write_time.Value.Day) + " " + CStr(Me.write_time.Value.Hour) + ":" + CStr(Me.write_time.Value.Minute) + ":" + CStr(Me.write_time.Value.Second)
         temp_addtime_to_sql = CStr(Me.addtime.Value.Year) + "-" + CStr(Me.addtime.Value.Month) + "-" + CStr(Me.addtime.Value.Day) + " " + CStr(Me.addtime.Value.Hour) + ":" + CStr(Me.addtime.Value.Minute) + ":" + CStr(Me.addtime.Value.Second)
         temp_relation_info = DbHelper.ReplaceSqlChar(Me.content.Text.Trim)
-        If temp_str_1 = "" Then
+        If temp_company = "" Then
             MessageBox.Show("未填写合同单位名称,请重新填写后保存.", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.company.Focus()
             Exit Sub
@@ -71,7 +71,7 @@ Public Class contract_add
         End If
 
         If flag = "新建" Then
-            temp_sql = "insert into contract_info (company,total_money,write_time,addtime,content) values ('" + temp_str_1 + "'," + temp_total_money + ",'" + temp_write_time_to_sql + "','" + temp_addtime_to_sql + "','" + temp_relation_info + "')"
+            temp_sql = "insert into contract_info (company,total_money,write_time,addtime,content) values ('" + temp_company + "'," + temp_total_money + ",'" + temp_write_time_to_sql + "','" + temp_addtime_to_sql + "','" + temp_relation_info + "')"
             If DbHelper.CheckExecuteSql(temp_sql) Then
                 DbHelper.RunCommand("")
                 MessageBox.Show("操作成功", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -81,7 +81,7 @@ Public Class contract_add
         End If
 
         If flag = "修改" Then
-            temp_sql = "update contract_info set company='" + temp_str_1 + "',total_money=" + temp_total_money + ",write_time='" + temp_write_time_to_sql + "',addtime='" + temp_addtime_to_sql + "',content='" + temp_relation_info + "' where id = " + CStr(id)
+            temp_sql = "update contract_info set company='" + temp_company + "',total_money=" + temp_total_money + ",write_time='" + temp_write_time_to_sql + "',addtime='" + temp_addtime_to_sql + "',content='" + temp_relation_info + "' where id = " + CStr(id)
             If DbHelper.CheckExecuteSql(temp_sql) Then
                 DbHelper.RunCommand("")
                 MessageBox.Show("操作成功", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
